@@ -89,9 +89,10 @@ Public Class passwords_auth_scramble
             StatusLabel.Text = "You have no ScramblePad Pin number yet: generate one first."
             Return
         End If
+        Dim keypad = Letters()
         Dim typed = ""
         For Each c In PinNo.Text
-            Dim digit = Array.FindIndex(Letters(), Function(letter) letter.Text.Equals(c.ToString(), StringComparison.OrdinalIgnoreCase))
+            Dim digit = Array.FindIndex(keypad, Function(letter) letter.Text.Equals(c.ToString(), StringComparison.OrdinalIgnoreCase))
             If digit < 0 Then
                 StatusLabel.Text = "Type only the letters shown on the keypad."
                 Return

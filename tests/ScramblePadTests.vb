@@ -52,7 +52,8 @@ Public Class ScramblePadTests
     End Function
 
     Private Shared Function Typed(ByVal page As String, ByVal pin As String) As String
-        Return String.Concat(pin.Select(Function(digit) Letters(page)(Val(digit))))
+        Dim keypad = Letters(page)
+        Return String.Concat(pin.Select(Function(digit) keypad(Val(digit))))
     End Function
 
     <Fact>
