@@ -104,8 +104,9 @@ Public Class ScramblePadTests
         Assert.Equal("You have no ScramblePad Pin number yet: generate one first.", Status(browser.PostBack(page, "LogonButton", Letters(page)(0))))
         Dim pin = Regex.Match(Status(browser.PostBack(page, "GeneratePinNoButton")), "\d{4}").Value
         page = browser.GetPage()
+        Dim keypad = Letters(page)
         Dim wrongPin = CStr((Val(pin(0)) + 1) Mod 10) & pin.Substring(1)
-        Dim notOnKeypad = "ABCDEFGHIJKLMNOPQRSTUVWXYZ".First(Function(letter) Not Letters(page).Contains(letter))
+        Dim notOnKeypad = "ABCDEFGHIJKLMNOPQRSTUVWXYZ".First(Function(letter) Not keypad.Contains(letter))
         For Each attempt In {
             ({"", "Type the letters for your ScramblePad Pin."}),
             ({Typed(page, wrongPin), "That is not your ScramblePad Pin."}),
@@ -113,7 +114,7 @@ Public Class ScramblePadTests
             ({"<" & Typed(page, pin), "Type only the letters shown on the keypad."})}
             Dim response = browser.PostBack(page, "LogonButton", attempt(0))
             Assert.Equal(attempt(1), Status(response))
-            Assert.Equal(Letters(page), Letters(response.Content.ReadAsStringAsync().Result))
+            Assert.Equal(keypad, Letters(response.Content.ReadAsStringAsync().Result))
             Assert.False(browser.SignedOn())
         Next
     End Sub
